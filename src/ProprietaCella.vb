@@ -1,4 +1,12 @@
 Public Class ProprietaCella
+    ' Mono raises ValueChanged while InitializeComponent sets the boxes' ranges, before the sliders
+    ' have theirs, so the boxes move the sliders only once the form is made.
+    Private Pronto As Boolean
+
+    Public Sub New()
+        InitializeComponent()
+        Pronto = True
+    End Sub
 
     Private Sub OK_Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
@@ -27,6 +35,7 @@ Public Class ProprietaCella
     End Sub
 
     Private Sub CHFine_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CHFine.ValueChanged
+        If Not Pronto Then Exit Sub
         CHFine_.Value = CInt(CHFine.Value)
         CheckCH(False)
     End Sub
@@ -36,6 +45,7 @@ Public Class ProprietaCella
     End Sub
 
     Private Sub CHInizio_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CHInizio.ValueChanged
+        If Not Pronto Then Exit Sub
         CHInizio_.Value = CInt(CHInizio.Value)
         CheckCH(True)
     End Sub
