@@ -5,11 +5,12 @@ set -euo pipefail
 cd "$(dirname "$0")/.."
 export DOTNET_NOLOGO=1 DOTNET_CLI_TELEMETRY_OPTOUT=1
 
-if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! ldconfig -p | grep -q libgdiplus; then
+if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v xauth >/dev/null \
+    || ! ldconfig -p | grep -q libgdiplus; then
     sudo=""
     [ "$(id -u)" = 0 ] || sudo=sudo
     $sudo apt-get update -q
-    DEBIAN_FRONTEND=noninteractive $sudo apt-get install -y -q mono-complete libgdiplus xvfb
+    DEBIAN_FRONTEND=noninteractive $sudo apt-get install -y -q mono-complete libgdiplus xvfb xauth
 fi
 
 dotnet build tests/BelmeTra.Tests.vbproj
