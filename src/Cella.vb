@@ -604,6 +604,12 @@ Public Class cella
             e.Graphics.DrawString(Lcanali, s, Brushes.Black, Rettangolo.Width / 2, Rettangolo.Height - iblSizeY + iblSizeY / 4, stringFormat)
         End If
         e.Graphics.DrawString(Lgain, s, Brushes.Black, Rettangolo.Width / 2, Rettangolo.Height - iblSizeY + iblSizeY / 2, stringFormat)
+        p.Dispose()
+        s.Dispose()
+        m.Dispose()
+        fbrush.Dispose()
+        PolyBrush.Dispose()
+        stringFormat.Dispose()
 
     End Sub
 #Region "API" 'bigger & better capture

@@ -117,7 +117,7 @@ Friend Class GradientPanel
     End Property
 
 
-    <Browsable(True), DefaultValue(GetType(System.Drawing.Color), "Blue"), NotifyParentProperty(True), EditorBrowsable(EditorBrowsableState.Always)> Public Property GradientEndColor()
+    <Browsable(True), DefaultValue(GetType(System.Drawing.Color), "LightGray"), NotifyParentProperty(True), EditorBrowsable(EditorBrowsableState.Always)> Public Property GradientEndColor()
         Get
             Return mEndColor
         End Get
@@ -211,6 +211,8 @@ Friend Class GradientPanel
         Dim b As LinearGradientBrush = New LinearGradientBrush(r, mStartColor, mEndColor, mGradientMode)
         FillRoundedRectangle(g, r, RoundDiametro, b, _RoundType)
         DrawRoundedRectangle(g, r, RoundDiametro, p, _RoundType)
+        p.Dispose()
+        b.Dispose()
         ' The base call comes after the fill and border so child painting and Paint handlers
         ' draw on top of the gradient.
         MyBase.OnPaint(e)
@@ -337,6 +339,8 @@ Friend Class RoundLabel
         Dim b As Brush = New SolidBrush(mFillColor)
         FillRoundedRectangle(g, r, mRoundPixel, b)
         DrawRoundedRectangle(g, r, mRoundPixel, p)
+        p.Dispose()
+        b.Dispose()
         ' The label text is drawn last so it sits on top of the filled shape.
         MyBase.OnPaint(e)
     End Sub
@@ -373,7 +377,7 @@ Public Class MyLabel
         MyBase.OnPaint(e)
         ' Drawn after the base paint so the border lies over the text. Both fields start at
         ' their defaults (width 0, empty colour) until they are set.
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, Me.cBorderColor, iBorderWidth, ButtonBorderStyle.Solid, Me.cBorderColor, iBorderWidth, ButtonBorderStyle.Solid, Me.cBorderColor, iBorderWidth, ButtonBorderStyle.Solid, Me.cBorderColor, iBorderWidth, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, Me.ClientRectangle, Me.cBorderColor, iBorderWidth, ButtonBorderStyle.Solid, Me.cBorderColor, iBorderWidth, ButtonBorderStyle.Solid, Me.cBorderColor, iBorderWidth, ButtonBorderStyle.Solid, Me.cBorderColor, iBorderWidth, ButtonBorderStyle.Solid)
     End Sub
 
 

@@ -21,15 +21,15 @@ Public Class ProprietaSat
     End Sub
 
     Private Sub Tilt_t_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tilt_t.TextChanged
-        ' Val gives 0 for non-numeric text, and values above Maximum (20) are skipped so the
-        ' slider keeps its last value.
-        If Val(Tilt_t.Text) <= Tilt.Maximum Then
+        ' Val gives 0 for non-numeric text, and values outside Minimum..Maximum (0..20) are
+        ' skipped so the slider keeps its last value.
+        If Val(Tilt_t.Text) >= Tilt.Minimum AndAlso Val(Tilt_t.Text) <= Tilt.Maximum Then
             Tilt.Value = CInt(Val(Tilt_t.Text))
         End If
     End Sub
 
     Private Sub Gain_t_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Gain_t.TextChanged
-        If Val(Gain_t.Text) <= Gain.Maximum Then
+        If Val(Gain_t.Text) >= Gain.Minimum AndAlso Val(Gain_t.Text) <= Gain.Maximum Then
             Gain.Value = CInt(Val(Gain_t.Text))
         End If
     End Sub

@@ -14,7 +14,7 @@ Public Class SceltaModello
     Private Sub SceltaModello_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Focus starts in the model list, so a model can be typed at once and Enter confirms it
         ' through AcceptButton.
-        Modello.Focus()
+        Modello.Select()
     End Sub
 
 End Class

@@ -12,19 +12,19 @@ Public Class UHFInput
     End Sub
 
     Private Sub UHF3_Dinaminca_t_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UHF3_Dinamica_t.TextChanged
-        ' Guards the slider, whose Value throws above its Maximum of 20 while typed text is not
-        ' yet clamped. Val reads empty text as 0.
-        If Val(UHF3_Dinamica_t.Text) <= UHF3_dinamica.Maximum Then
+        ' Guards the slider, whose Value throws outside its Minimum..Maximum of 0..20 while typed
+        ' text is not yet clamped. Val reads empty text as 0.
+        If Val(UHF3_Dinamica_t.Text) >= UHF3_dinamica.Minimum AndAlso Val(UHF3_Dinamica_t.Text) <= UHF3_dinamica.Maximum Then
             UHF3_dinamica.Value = Val(UHF3_Dinamica_t.Text)
         End If
     End Sub
     Private Sub UHF1_Dinamica_t_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UHF1_Dinamica_t.TextChanged
-        If Val(UHF1_Dinamica_t.Text) <= UHF1_dinamica.Maximum Then
+        If Val(UHF1_Dinamica_t.Text) >= UHF1_dinamica.Minimum AndAlso Val(UHF1_Dinamica_t.Text) <= UHF1_dinamica.Maximum Then
             UHF1_dinamica.Value = Val(UHF1_Dinamica_t.Text)
         End If
     End Sub
     Private Sub UHF2_Dinamnica_t_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UHF2_Dinamica_t.TextChanged
-        If Val(UHF2_Dinamica_t.Text) <= UHF2_dinamica.Maximum Then
+        If Val(UHF2_Dinamica_t.Text) >= UHF2_dinamica.Minimum AndAlso Val(UHF2_Dinamica_t.Text) <= UHF2_dinamica.Maximum Then
             UHF2_dinamica.Value = Val(UHF2_Dinamica_t.Text)
         End If
     End Sub

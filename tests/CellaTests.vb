@@ -128,6 +128,8 @@ Public Class CellaTests
                      p.Gain_t.Text = "18"
                      p.Tilt_t.Text = "7"
                      p.Tilt_t.Text = "27"
+                     p.Tilt_t.Text = "-3"
+                     p.Gain_t.Text = "-3"
                      p.P_18_0.Checked = True
                      p.OK_Button.PerformClick()
                  End Sub)

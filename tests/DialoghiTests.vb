@@ -22,6 +22,11 @@ Public Class DialoghiTests
             ' Typed, not yet checked against the box's own maximum.
             u.UHF3_Dinamica_t.Controls.OfType(Of TextBox)().First().Text = "25"
             Assert.Equal(14, u.UHF3_dinamica.Value)
+            ' A negative number typed into any box leaves its slider.
+            For Each b As NumericUpDown In {u.UHF1_Dinamica_t, u.UHF2_Dinamica_t, u.UHF3_Dinamica_t}
+                b.Controls.OfType(Of TextBox)().First().Text = "-2"
+            Next
+            Assert.Equal({0, 0, 14}, {u.UHF1_dinamica.Value, u.UHF2_dinamica.Value, u.UHF3_dinamica.Value})
             u.UHF2_dinamica.Value = 6
             GetType(TrackBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(u.UHF2_dinamica, {EventArgs.Empty})
             Assert.Equal("6", u.UHF2_Dinamica_t.Text)

@@ -38,6 +38,11 @@ Public Class MyClassTests
             l.BorderColor = Color.Green
             l.BorderWidth = 2
             Assert.Equal(Argb(Color.Green, Color.Green, Color.Blue), Pixel(l, New Point(0, 15), New Point(1, 15), New Point(30, 15)))
+            ' Repainting the right half alone draws no border line at that half's left edge.
+            Using b As New Bitmap(60, 30), g As Graphics = Graphics.FromImage(b)
+                GetType(MyLabel).GetMethod("OnPaint", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(l, {New PaintEventArgs(g, New Rectangle(30, 0, 30, 30))})
+                Assert.Equal({Color.Green.ToArgb(), 0}, {b.GetPixel(59, 15).ToArgb(), b.GetPixel(30, 15).ToArgb()})
+            End Using
         End Using
     End Sub
 
