@@ -11,7 +11,7 @@ Public Class UHFInput
         Me.Close()
     End Sub
 
-    Private Sub UHF3_Dinaminca_t_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UHF3_Dinamica_t.TextChanged
+    Private Sub UHF3_Dinamica_t_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UHF3_Dinamica_t.TextChanged
         ' Guards the slider, whose Value throws outside its Minimum..Maximum of 0..20 while typed
         ' text is not yet clamped. Val reads empty text as 0.
         If Val(UHF3_Dinamica_t.Text) >= UHF3_dinamica.Minimum AndAlso Val(UHF3_Dinamica_t.Text) <= UHF3_dinamica.Maximum Then
@@ -23,7 +23,7 @@ Public Class UHFInput
             UHF1_dinamica.Value = Val(UHF1_Dinamica_t.Text)
         End If
     End Sub
-    Private Sub UHF2_Dinamnica_t_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UHF2_Dinamica_t.TextChanged
+    Private Sub UHF2_Dinamica_t_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UHF2_Dinamica_t.TextChanged
         If Val(UHF2_Dinamica_t.Text) >= UHF2_dinamica.Minimum AndAlso Val(UHF2_Dinamica_t.Text) <= UHF2_dinamica.Maximum Then
             UHF2_dinamica.Value = Val(UHF2_Dinamica_t.Text)
         End If
