@@ -385,7 +385,7 @@ Public Class cella
             If bCanMove Then
 
                 ToolTip1.ToolTipTitle = "Cell " & Nome()
-                ToolTip1.SetToolTip((Me), "Channel Start " + CH_inizio.ToString + vbCrLf + "Channel End " + CH_fine.ToString + vbCrLf + "Gain " + iGain.ToString + vbCrLf + "UHF Input " + UHF.ToString + vbCrLf + IIf(bDigitale, "Digital", "Analog") + IIf(bOff, vbCrLf + "OFF", ""))
+                ToolTip1.SetToolTip(Me, "Channel Start " + CH_inizio.ToString + vbCrLf + "Channel End " + CH_fine.ToString + vbCrLf + "Gain " + iGain.ToString + vbCrLf + "UHF Input " + UHF.ToString + vbCrLf + IIf(bDigitale, "Digital", "Analog") + IIf(bOff, vbCrLf + "OFF", ""))
             Else
                 If (bCanTilt) Then
                     Dim s As String
@@ -406,10 +406,10 @@ Public Class cella
                             s = "18V - 22KHz"
                     End Select
                     ToolTip1.ToolTipTitle = "Input " + Nome()
-                    ToolTip1.SetToolTip((Me), "Gain " + iGain.ToString + IIf(bOff, vbCrLf + "OFF", "") + vbCrLf + "Tilt " + iTiltLevel.ToString + vbCrLf + "LNB " + s)
+                    ToolTip1.SetToolTip(Me, "Gain " + iGain.ToString + IIf(bOff, vbCrLf + "OFF", "") + vbCrLf + "Tilt " + iTiltLevel.ToString + vbCrLf + "LNB " + s)
                 Else
                     ToolTip1.ToolTipTitle = "Input " + Nome()
-                    ToolTip1.SetToolTip((Me), "Gain " + iGain.ToString + IIf(bOff, vbCrLf + "OFF", ""))
+                    ToolTip1.SetToolTip(Me, "Gain " + iGain.ToString + IIf(bOff, vbCrLf + "OFF", ""))
 
                 End If
             End If

@@ -232,7 +232,7 @@ Friend Class TransparentPanel
             ' &H20 is WS_EX_TRANSPARENT, which makes the window paint after the windows
             ' beneath it so they show through.
             cp.ExStyle = (cp.ExStyle Or &H20I)
-            Return (cp)
+            Return cp
         End Get
     End Property
 
